@@ -8,7 +8,7 @@ Module ComSupport
     Dim sRxBuff As String
 
     Function InitCom(ByRef ComPort As Short, ByRef ComSpeed As Short)
-        bComOpen = False
+        Call QuitCom()
         iComNumber = ComPort
         ' Stored one above the argument: ComSpeed -1 selects case 0 (2400 baud), and 2 selects
         ' case 3 (19200 baud).

@@ -7,7 +7,7 @@ Public Class frmOptions
     Private bInit As Boolean                ' その他のフラグ初期化済フラグ
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' bChgReq is set only by a user click after Load finishes. Pressing OK without touching
-        ' any option leaves the globals as they are and does not reopen the port.
+        ' any option leaves the globals as they are and does not close the port.
         If bChgReq = True Then
             Call UpdateSysValue()
         End If
@@ -18,7 +18,7 @@ Public Class frmOptions
 
     End Sub
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        ' Cancel leaves every global untouched and does not reopen the port, whatever was clicked.
+        ' Cancel leaves every global untouched and does not close the port, whatever was clicked.
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
 
@@ -172,8 +172,9 @@ Public Class frmOptions
             iDefComSpeed = 3
         End If
 
-        ' InitCom reopens the port with the values just stored, so it must run after both globals
-        ' are updated. It runs after any click, even one that restored the old choice.
+        ' InitCom closes the port and takes the values just stored, so it must run after both
+        ' globals are updated; the next Connect opens the port with them. It runs after any click,
+        ' even one that restored the old choice.
         Call InitCom(iDefComPort, iDefComSpeed)
     End Sub
 

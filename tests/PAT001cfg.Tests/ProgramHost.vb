@@ -69,3 +69,36 @@ Friend Module ProgramHost
     End Sub
 
 End Module
+
+''' <summary>
+''' The controller's stand-in on a pseudo-terminal at COMn in the working folder, as the README's
+''' start command runs it. The test run needs the modem-line library in LD_PRELOAD.
+''' </summary>
+Friend Class ControllerOnPort
+    Implements IDisposable
+
+    Public Const SERIAL As String = "0123456789"
+    Private ReadOnly prcSocat As Process
+    Private ReadOnly sLink As String
+
+    Public Sub New(ByVal iPort As Integer, Optional ByVal sVer As String = "1.10")
+        Dim sExe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PATController.exe")
+
+        If InStr(Environment.GetEnvironmentVariable("LD_PRELOAD"), "modemlines") = 0 Then
+            Throw New InvalidOperationException("run the tests with stubs/modemlines.so in LD_PRELOAD, as the README says")
+        End If
+        sLink = "COM" & iPort
+        IO.File.Delete(sLink)
+        prcSocat = Process.Start("socat", "PTY,link=" & sLink & ",raw,echo=0 ""EXEC:mono " & sExe & " " & SERIAL & " " & sVer & """")
+        Do Until IO.File.Exists(sLink)
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        prcSocat.Kill()
+        prcSocat.WaitForExit()
+        IO.File.Delete(sLink)
+    End Sub
+
+End Class

@@ -11,6 +11,8 @@ Public Class StartTests
                 Assert.False(frmMain.mnuFileSave.Enabled)
                 Assert.Equal("PAT-001 未接続", frmMain.ToolStripStatusLabel1.Text)
                 Assert.Equal(5, frmMain.TabControl1.TabPages.Count)
+                Assert.Equal("5000", frmMain.DefSpeedText_1.Text)
+                Assert.Equal("350", frmMain.MotorInfo_0.Text)
                 Assert.True(frmMain.Timer1.Enabled)
             End Sub)
     End Sub
