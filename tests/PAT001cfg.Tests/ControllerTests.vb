@@ -68,10 +68,10 @@ Public Class ControllerTests
             Dim sMessages = RunProgram(
                 Sub()
                     frmMain.CmdConnect.PerformClick()
-                    iPATMotRun = 750
+                    ClickControl(frmMain.MotorCmd_2)
                     TypeInto(frmMain.DefSpeedText_1, "30000")
                     TypeInto(frmMain.DefSpeedText_0, "6000")
-                    bPATStageMode = True
+                    ClickControl(frmMain.StageMode_1)
                     frmMain.CmdStore.PerformClick()
 
                     Assert.Equal("6000", Query("?:D0"))
