@@ -74,7 +74,7 @@ Module FileModule
 		On Error Resume Next
 		
 		Dim bNoError As Boolean
-		Dim filenum As Object
+		Dim filenum As Integer
 		Dim cIDMsg As Single
 		Dim szBuf As String
 		Dim lBuf As Byte
@@ -102,7 +102,7 @@ Module FileModule
 		For i = 0 To 63
 			rHeader.sComment(i) = 32
 		Next 
-		For i = 0 To 21
+		For i = 0 To 19
 			rHeader.cRSV(i) = 0
 		Next 
 		For i = 0 To 47
@@ -229,7 +229,7 @@ Module FileModule
 		On Error Resume Next
 		
 		Dim bNoError As Boolean
-		Dim filenum As Object
+		Dim filenum As Integer
 		Dim cIDMsg As Single
 		Dim szBuf As String
 		Dim lBuf As Byte, i As Integer
@@ -438,7 +438,7 @@ Module FileModule
 		'---------------- Ceck serial number
 		If LoadPatFile And bSysModeSerCheck Then
 			szBuf = ""
-			For i = 0 To 15
+			For i = 0 To 9
 				szBuf = szBuf & Chr(rHeader.sPATSerial(i))
 			Next 
 			If bPATValid And (sPATSerial <> szBuf) Then
