@@ -13,6 +13,9 @@ Public Class StartTests
                 Assert.Equal(5, frmMain.TabControl1.TabPages.Count)
                 Assert.Equal("5000", frmMain.DefSpeedText_1.Text)
                 Assert.Equal("350", frmMain.MotorInfo_0.Text)
+                ' Showing the settings changes none of them.
+                Assert.Equal({0, 0}, iPATLSMode)
+                Assert.True(bPATEMGStopMode)
                 Assert.True(frmMain.Timer1.Enabled)
             End Sub)
     End Sub
