@@ -28,6 +28,34 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub Options_ThatClosesThePort_ShowsTheLinkAsNotConnected()
+        Using ctl As New ControllerOnPort(1)
+            RunProgram(
+                Sub()
+                    Dim frm As frmMain = frmMain
+                    frm.CmdConnect.PerformClick()
+                    frm.mnuToolsOptions.PerformClick()
+                    frm.CmdLoad.PerformClick()
+                    Assert.False(bPATValid)
+                    Assert.Equal(System.Drawing.Color.Red, frm.PictureBox1.BackColor)
+                    Assert.Equal("PAT-001 未接続", frm.ToolStripStatusLabel1.Text)
+
+                    frm.CmdConnect.PerformClick()
+                    Assert.Equal(System.Drawing.Color.Lime, frm.PictureBox1.BackColor)
+                    Dim sRet As String = Nothing
+                    Assert.True(SendCmdCom("Z:CR1562", sRet))
+                    frm.CmdLoad.PerformClick()
+                    Assert.Equal("750", frm.MotorInfo_0.Text)
+                End Sub,
+                answerDialog:=Sub(frm)
+                                  Dim frmOpt As frmOptions = CType(frm, frmOptions)
+                                  ClickControl(frmOpt.ComSpeedOption_3)
+                                  frmOpt.OK_Button.PerformClick()
+                              End Sub)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Exit_ClosesThePortAndTheWindow()
         Using ctl As New ControllerOnPort(1)
             RunProgram(
