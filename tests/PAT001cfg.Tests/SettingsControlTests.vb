@@ -73,6 +73,21 @@ Public Class SettingsControlTests
                 Assert.True(bPATEMGStopMode)
                 Assert.True(bPATExtJOG)
                 Assert.True(bPATSIOFlow)
+
+                ' Each limit-switch box greys its pair and stores -1 when cleared, and enables the pair
+                ' with mode 0 when checked again.
+                ClickControl(frmMain.ExtLSCheck_0)
+                ClickControl(frmMain.ExtLSCheck_1)
+                Assert.Equal(-1, iPATLSMode(0))
+                Assert.Equal(-1, iPATLSMode(1))
+                Assert.False(frmMain.LSFrame_0.Enabled)
+                Assert.False(frmMain.LSFrame_1.Enabled)
+                ClickControl(frmMain.ExtLSCheck_0)
+                ClickControl(frmMain.ExtLSCheck_1)
+                Assert.Equal(0, iPATLSMode(0))
+                Assert.Equal(0, iPATLSMode(1))
+                Assert.True(frmMain.LSFrame_0.Enabled)
+                Assert.True(frmMain.LSFrame_1.Enabled)
             End Sub)
     End Sub
 
