@@ -184,7 +184,7 @@ Module MainModule
                 frmMain.TabPage4.Text = "拡張設定１"
                 frmMain.TabPage5.Text = "拡張設定２"
             End If
-        Else
+        ElseIf bExtMode = False Then
             frmMain.TabPage4.Text = ""
             frmMain.TabPage5.Text = ""
         End If

@@ -37,6 +37,9 @@ Public Class StartTests
                 Call OptionCmd("/EXT")
                 Assert.Equal(1, iLangMode)
                 Assert.Equal("EXTEND 1/2", frmMain.TabPage4.Text)
+                ' A switch after /EXT leaves its tab titles.
+                Call OptionCmd("/COM:12")
+                Assert.Equal("EXTEND 1/2", frmMain.TabPage4.Text)
                 Call frmMain.DispStatusMsg(0)
                 Assert.Equal("PAT-001 not connected", frmMain.ToolStripStatusLabel1.Text)
             End Sub)
