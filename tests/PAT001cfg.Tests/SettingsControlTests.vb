@@ -111,6 +111,12 @@ Public Class SettingsControlTests
                 TypeInto(frmMain.JogSpeedText, "99")
                 TypeInto(frmMain.JogSpeedText, "30049")
                 Assert.Equal("200", frmMain.JogSpeedText.Text)
+
+                ' A cleared box keeps the value it had, even where 0 is in range.
+                TypeInto(frmMain.DefSpeedText_2, "300")
+                TypeInto(frmMain.DefSpeedText_2, "")
+                Assert.Equal(300, iPATDefSpeedTime)
+                Assert.Equal("300", frmMain.DefSpeedText_2.Text)
             End Sub)
     End Sub
 
