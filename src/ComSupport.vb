@@ -230,17 +230,18 @@ Module ComSupport
             buff = frmMain.SerialPort1.ReadExisting()
             If buff <> "" Then newstr = newstr & buff
 
-            ' A reply counts as complete once CR/LF appears, and its last two characters are
-            ' dropped, so "OK" CR LF yields "OK". A bare CR/LF of length two is returned
-            ' unchanged.
+            ' A reply counts as complete once CR/LF appears, and only the text before it is kept,
+            ' so "OK" CR LF yields "OK". A bare CR/LF of length two is returned unchanged.
             If InStr(1, newstr, vbCrLf) <> 0 Then
                 If Len(newstr) > 2 Then
-                    newstr = Mid(newstr, 1, Len(newstr) - 2)
+                    newstr = Mid(newstr, 1, InStr(1, newstr, vbCrLf) - 1)
                 End If
                 Rcmd = newstr
                 bExitFlag = False
             End If
 
+            ' Timer starts again from 0 at midnight.
+            If Microsoft.VisualBasic.DateAndTime.Timer < now Then now = now - 86400
             If Microsoft.VisualBasic.DateAndTime.Timer > now + 5 Then
                 ' On timeout the partial text, possibly Nothing, is still handed back with False.
                 Rcmd = newstr
