@@ -151,10 +151,10 @@ Module ComSupport
 
     End Function
 
-    Public Function PutsCom(ByRef str_Renamed As String) As Boolean
+    Public Function PutsCom(ByRef str As String) As Boolean
         ' Write a CR/LF terminated string to the command port
         If (frmMain.SerialPort1.CtsHolding) Then
-            frmMain.SerialPort1.Write(str_Renamed & vbCr & vbLf)
+            frmMain.SerialPort1.Write(str & vbCr & vbLf)
             PutsCom = True
         Else
             PutsCom = False
@@ -162,8 +162,8 @@ Module ComSupport
         Return PutsCom
     End Function
 
-    Public Function GetsCom(ByRef str_Renamed As String) As Boolean
-        GetsCom = CommRead(str_Renamed)
+    Public Function GetsCom(ByRef str As String) As Boolean
+        GetsCom = CommRead(str)
     End Function
 
     Public Function IntHandlerCom()
@@ -219,12 +219,12 @@ Module ComSupport
 
     Public Function CommRead(ByRef Rcmd As String) As Boolean
         Dim bExitFlag = True
-        On Error GoTo OnJumpErrorCtlTs411
+        On Error GoTo ReadError
         Dim buff As String
 
         Dim newstr As String = Nothing
         ' Timer counts seconds, so the limit below is five seconds from the start.
-        Dim now As Object = Microsoft.VisualBasic.DateAndTime.Timer
+        Dim fStart As Double = Microsoft.VisualBasic.DateAndTime.Timer
         Do While (bExitFlag)
             buff = ""
             buff = frmMain.SerialPort1.ReadExisting()
@@ -241,8 +241,8 @@ Module ComSupport
             End If
 
             ' Timer starts again from 0 at midnight.
-            If Microsoft.VisualBasic.DateAndTime.Timer < now Then now = now - 86400
-            If Microsoft.VisualBasic.DateAndTime.Timer > now + 5 Then
+            If Microsoft.VisualBasic.DateAndTime.Timer < fStart Then fStart = fStart - 86400
+            If Microsoft.VisualBasic.DateAndTime.Timer > fStart + 5 Then
                 ' On timeout the partial text, possibly Nothing, is still handed back with False.
                 Rcmd = newstr
                 Return False
@@ -252,7 +252,7 @@ Module ComSupport
         If bComRxValid Then bComRxValid = False
         Return True
 ' Any runtime error ends the read with False and leaves Rcmd as it was.
-OnJumpErrorCtlTs411:
+ReadError:
         Return False
     End Function
 
