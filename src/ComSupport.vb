@@ -27,8 +27,6 @@ Module ComSupport
     End Function
 
     Function OpenCom() As Boolean
-        Dim temp As Boolean = False
-
         ' No case matches outside 0 to 4, so the port keeps whatever speed and framing it already
         ' had.
         Select Case iComSpeed
@@ -72,20 +70,15 @@ Module ComSupport
             Else
                 MsgBox(Err.Description, MsgBoxStyle.Critical, "PAT-001 LINK")
             End If
-            temp = False
             Return (False)
         End Try
-        temp = True
 
         ' Set open flag
-        If (temp) Then
-            frmMain.SerialPort1.RtsEnable = True
-            frmMain.SerialPort1.DtrEnable = True
-            ' Stale input is discarded so it cannot be taken as the first reply.
-            frmMain.SerialPort1.DiscardInBuffer()
-            bComOpen = True
-        End If
-        OpenCom = temp
+        frmMain.SerialPort1.RtsEnable = True
+        frmMain.SerialPort1.DtrEnable = True
+        ' Stale input is discarded so it cannot be taken as the first reply.
+        frmMain.SerialPort1.DiscardInBuffer()
+        bComOpen = True
         Return True
     End Function
 
@@ -101,8 +94,7 @@ Module ComSupport
     End Function
 
     Function GetOpenStatusCom() As Boolean
-        Dim temp As Boolean = bComOpen
-        Return temp
+        Return bComOpen
     End Function
 
     Function SendCmdCom(ByRef cmdstr As String, ByRef rcvstr As String) As Boolean
@@ -123,7 +115,6 @@ Module ComSupport
 
             ' clear global comm variables
             bComRxValid = False
-            Dim temp As Object = ""
             rcvstr = ""
 
             ' Send command to controller
@@ -226,7 +217,6 @@ Module ComSupport
         ' Timer counts seconds, so the limit below is five seconds from the start.
         Dim fStart As Double = Microsoft.VisualBasic.DateAndTime.Timer
         Do While (bExitFlag)
-            buff = ""
             buff = frmMain.SerialPort1.ReadExisting()
             If buff <> "" Then newstr = newstr & buff
 

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
 Module FileModule
 	''' <summary>
 	''' Block sizes in bytes. LoadPatFile uses them as literal seek positions: the PAT block at 129
@@ -75,7 +74,6 @@ Module FileModule
 		
 		Dim bNoError As Boolean
 		Dim filenum As Integer
-		Dim cIDMsg As Single
 		Dim szBuf As String
 		Dim lBuf As Byte
 		Dim i As Integer
@@ -230,8 +228,6 @@ Module FileModule
 		
 		Dim bNoError As Boolean
 		Dim filenum As Integer
-		Dim cIDMsg As Single
-		Dim szBuf As String
 		Dim lBuf As Byte, i As Integer
 		
 		' There is no overwrite prompt, and the ID, creation date, comment and reserve bytes are
@@ -334,8 +330,6 @@ Module FileModule
 	''' </summary>
 	Private Sub StoreParam()
 		
-		Dim Dummy As Integer
-		
 		'---------- PAT Config
 		rPATCfg.lPATDefSpeedMin = lPATDefSpeedMin
 		rPATCfg.lPATDefSpeedMax = lPATDefSpeedMax
@@ -396,7 +390,6 @@ Module FileModule
 		End If
 		
 		'------------------- Read patfile header
-		Dim lBuf As Integer
 		Dim szBuf As String
 		Dim i As Integer
 		Dim zBuf As Byte

@@ -138,7 +138,6 @@ Module MainModule
         Dim str As String
         Dim sLine As String
         Dim cmdStr As String
-        Dim nChk As Integer
         Dim n As Long
 
         ' Upper-casing makes the switches case-insensitive, and any text before the first "/" is
@@ -153,7 +152,6 @@ Module MainModule
             If str = "/" Then
                 cmdStr = "/"
             ElseIf Left(cmdStr, 1) = "/" Then
-                nChk = AscW(str)
                 '全角
                 If str = "　" Or str = " " Then
                     Call OptionCmd(cmdStr)
