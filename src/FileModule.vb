@@ -85,8 +85,8 @@ Module FileModule
 		Next 
 		rHeader.dCreateDate = Now
 		rHeader.dUpDate = Now
-		rHeader.iVerMaj = 2
-		rHeader.iVerMin = 0
+		rHeader.iVerMaj = PROG_VERMAJ
+		rHeader.iVerMin = PROG_VERMIN
 		' Only the first ten characters of sPATSerial go into the header.
 		If bPATValid Then
 			szBuf = sPATSerial
@@ -234,8 +234,8 @@ Module FileModule
 		' rewritten from rHeader as they stand. rHeader must already hold a header from
 		' CreatePatFile or LoadPatFile.
 		rHeader.dUpDate = Now
-		rHeader.iVerMaj = 2
-		rHeader.iVerMin = 0
+		rHeader.iVerMaj = PROG_VERMAJ
+		rHeader.iVerMin = PROG_VERMIN
 		' When bPATValid is False, the serial already in rHeader is kept.
 		If bPATValid Then
 			For i = 0 To 9

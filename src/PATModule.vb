@@ -90,7 +90,7 @@ Module PATModule
 				str = "cannot connect PAT-001."
                 MsgBox(str, MsgBoxStyle.Critical, "PAT-001 LINK")
 			End If
-        ElseIf fPATVer < 1.1 Then
+        ElseIf fPATVer < TARGET_VER Then
             If iLangMode = 0 Then
                 str = "古いバージョンのPAT-001は接続できません。"
                 MsgBox(str, MsgBoxStyle.Critical, "PAT-001通信")
