@@ -22,7 +22,7 @@ Module FileModule
 		Dim dUpDate As Date '8                     :更新年月日
 		Dim iVerMaj As Short '2                    :ソフトバージョン(Major)
 		Dim iVerMin As Short '2                    :ソフトバージョン(minor)
-		Dim sPATSerial() As Byte '10                 :ビット置換
+		Dim sPATSerial() As Byte '17                 :ビット置換
 		Dim sComment() As Byte '64                   :コメント文字列
 		Dim cRSV() As Byte
 	End Structure
@@ -428,7 +428,7 @@ Module FileModule
 				LoadPatFile = False
 			End If
 		End If
-		'---------------- Ceck serial number
+		'---------------- Check serial number
 		If LoadPatFile And bSysModeSerCheck Then
 			szBuf = ""
 			For i = 0 To 9
